@@ -286,9 +286,9 @@ Module Module1
                 End If
 
                 If NameExist = 0 Then
-                    ' After the loop SegNum equals SegCount + 1, so a new name is inserted after
-                    ' every existing record.
-                    InsertSeg1(SegNum)
+                    ' A new name goes in at the first record it beats; if it beats none, after
+                    ' the loop SegNum equals SegCount + 1 and it is appended.
+                    InsertSeg1(If(BestExist = 0, SegNum, BestExist))
                 End If
 
                 Try
@@ -343,8 +343,8 @@ Module Module1
                     MoveNameTo1(NameNum, BestExist)
                 End If
 
-                If SegNum <= 10 And NameExist = 0 Then
-                    InsertSeg1(SegNum)
+                If BestExist <> 0 And NameExist = 0 Then
+                    InsertSeg1(BestExist)
                 End If
 
             End If
@@ -561,8 +561,8 @@ Module Module1
     End Function
 
     ''' <summary>
-    ''' Data2.bin counterpart of SaveSetting1, using 34-byte records without a level. Unlike
-    ''' SaveSetting1, a new name goes to the first slot it beats, and NameNum keeps the last
+    ''' Data2.bin counterpart of SaveSetting1, using 34-byte records without a level. As in
+    ''' SaveSetting1, a new name goes to the first slot it beats; NameNum keeps the last
     ''' matching record rather than the first.
     ''' </summary>
     Public Sub SaveSetting2(ByVal Name As String, ByVal Sec As Byte, ByVal Min As Byte)
