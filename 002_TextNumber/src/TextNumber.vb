@@ -25,7 +25,7 @@ Public Class TextNumber
         End Set
     End Property
     Private Sub TextNumber_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
-        Dim K As Byte, F As Byte
+        Dim K As Integer, F As Integer
         Dim J As Boolean
         F = Me.Text.Length
         If e.KeyChar = "-" And Salb = False Then
