@@ -38,6 +38,12 @@ Public Class GameFormTests
         Assert.Equal(3, Level)
         Assert.Equal(5, TotalSec)
         Assert.Equal(1, TotalMin)
+
+        Dim NextPlayer As New Welcome
+        NextPlayer.Show()
+        NextPlayer.TextBox1.Text = "Sara"
+        NextPlayer.PowerButton1.PerformClick()
+        Assert.Equal(0, IsOldStud)
     End Sub
 
     <Fact>

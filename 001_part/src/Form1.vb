@@ -118,7 +118,8 @@ Public Class Form1
         Dim mn, rev1, rev2, ep, mp As Byte
         Dim itc As Boolean
         ' Time per level shrinks: 3:59, 2:59, 1:59, 0:59, then 0:30. If an image fails to load,
-        ' PictureBox1 keeps the image it already had.
+        ' PictureBox1 keeps the image it already had; a replaced image is disposed.
+        Dim OldImage As Image = PictureBox1.Image
         Select Case Level
             Case 1 : Me.Text = "تعرف على الصورة - المرحلة الأولى"
                 Min = 3 : Sec = 59
@@ -136,6 +137,7 @@ Public Class Form1
                 Min = 0 : Sec = 30
                 Try : PictureBox1.Image = Image.FromFile("image\img5.jpg") : Catch : End Try
         End Select
+        If OldImage IsNot Nothing AndAlso OldImage IsNot PictureBox1.Image Then OldImage.Dispose()
         Quiz = 0
         Randomize()
         For mn = 0 To 15
@@ -267,8 +269,12 @@ Public Class Form1
         Dim Gr As Graphics = e.Graphics
         ' The first frame encloses the tile grid, which spans x 40 to 296 and y 16 to 272. The
         ' second frames the time display.
-        Gr.DrawRectangle(New Pen(Color.Black, 3), 39, 15, 257, 257)
-        Gr.DrawRectangle(New Pen(Color.Brown, 3), 350, 204, 178, 70)
+        Using P As New Pen(Color.Black, 3)
+            Gr.DrawRectangle(P, 39, 15, 257, 257)
+        End Using
+        Using P As New Pen(Color.Brown, 3)
+            Gr.DrawRectangle(P, 350, 204, 178, 70)
+        End Using
     End Sub
 #End Region
 

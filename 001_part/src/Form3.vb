@@ -202,8 +202,12 @@ Partial Public Class Form3
     ''' </summary>
     Private Sub Form1_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint
         Dim gr As Graphics = e.Graphics
-        gr.DrawRectangle(New Pen(Color.Black, 3), 39, 103, 321, 193)
-        gr.DrawRectangle(New Pen(Color.Brown, 3), 36, 14, 170, 67)
+        Using P As New Pen(Color.Black, 3)
+            gr.DrawRectangle(P, 39, 103, 321, 193)
+        End Using
+        Using P As New Pen(Color.Brown, 3)
+            gr.DrawRectangle(P, 36, 14, 170, 67)
+        End Using
     End Sub
 
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick

@@ -21,6 +21,8 @@ Public Class Welcome
         Dim tmpc1 As Char
         Dim TotalStudents As Byte
         TotalStudents = br.ReadByte
+        ' A name that is not found leaves the player new, whoever was looked up before.
+        IsOldStud = 0
 
         For i As Byte = 1 To TotalStudents
             Dim chart As String = ""
