@@ -190,7 +190,7 @@ Partial Public Class Form3
         End If
     End Sub
 
-    Private Sub Form1_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
+    Private Sub Form3_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
         Timer1.Enabled = False
         Dim MF As New Main
         MF.Show()
@@ -200,7 +200,7 @@ Partial Public Class Form3
     ''' <summary>
     ''' Draws frames just outside the tile area (PictureBox1 at 40,104) and around the clock labels.
     ''' </summary>
-    Private Sub Form1_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint
+    Private Sub Form3_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint
         Dim gr As Graphics = e.Graphics
         Using P As New Pen(Color.Black, 3)
             gr.DrawRectangle(P, 39, 103, 321, 193)
