@@ -10,15 +10,15 @@ Public Class BestRes
 
         Dim TotalStudents As Byte = br.ReadByte
         For i As Byte = 1 To TotalStudents
-            Dim chart As String = ""
+            Dim CurrentName As String = ""
             For Each b As Byte In br.ReadBytes(30)
                 If b = 0 Then Exit For
-                chart = chart & Chr(b)
+                CurrentName = CurrentName & Chr(b)
             Next
             Dim Sec As Byte = br.ReadByte
             Dim Min As Byte = br.ReadByte
             br.ReadInt16()
-            Dim Line As String = i & " - " & chart & " - " & Min.ToString("00") & ":" & Sec.ToString("00")
+            Dim Line As String = i & " - " & CurrentName & " - " & Min.ToString("00") & ":" & Sec.ToString("00")
             ' Only Data1.bin records carry the level byte.
             If ShowBest = 1 Then Line = Line & " - المرحلة " & br.ReadByte
             ListBox1.Items.Add(Line)

@@ -18,25 +18,25 @@ Public Class Welcome
         Dim fs As New IO.FileStream("Data1.bin", IO.FileMode.OpenOrCreate)
         Dim br As New IO.BinaryReader(fs)
 
-        Dim tmpc1 As Char
+        Dim CurrentChar As Char
         Dim TotalStudents As Byte
         TotalStudents = br.ReadByte
         ' A name that is not found leaves the player new, whoever was looked up before.
         IsOldStud = 0
 
         For i As Byte = 1 To TotalStudents
-            Dim chart As String = ""
-            tmpc1 = Chr(br.ReadByte)
-            chart = chart & tmpc1
-            While tmpc1 <> Chr(0)
-                tmpc1 = Chr(br.ReadByte)
-                If tmpc1 <> Chr(0) Then chart = chart & tmpc1
+            Dim CurrentName As String = ""
+            CurrentChar = Chr(br.ReadByte)
+            CurrentName = CurrentName & CurrentChar
+            While CurrentChar <> Chr(0)
+                CurrentChar = Chr(br.ReadByte)
+                If CurrentChar <> Chr(0) Then CurrentName = CurrentName & CurrentChar
             End While
             ' Skips the name padding to the record's data bytes; for i = 2 this is 66, and the
             ' five bytes read or skipped after it end at 71, the start of the third record.
             br.BaseStream.Position = 31 + 35 * (i - 1)
 
-            If StudName = chart Then
+            If StudName = CurrentName Then
                 IsOldStud = 1
                 TotalSec = br.ReadByte
                 TotalMin = br.ReadByte
