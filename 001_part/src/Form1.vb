@@ -116,7 +116,7 @@ Public Class Form1
         Label3.Visible = True
         Label10.Visible = True
         Dim mn, rev1, rev2, ep, mp As Byte
-        Dim itc As Boolean
+        Dim Repeated As Boolean
         ' Time per level shrinks: 3:59, 2:59, 1:59, 0:59, then 0:30. If an image fails to load,
         ' PictureBox1 keeps the image it already had; a replaced image is disposed.
         Dim OldImage As Image = PictureBox1.Image
@@ -154,14 +154,14 @@ Public Class Form1
             ' A pair is redrawn while its product matches an earlier one, so all sixteen products
             ' differ. The 1-to-10 table has far more than sixteen distinct products, so the loop
             ' ends.
-            itc = 1
-            Do Until Not (itc = True)
-                itc = 0
+            Repeated = True
+            Do Until Not (Repeated = True)
+                Repeated = False
                 rev1 = Int((Rnd() * 10) + 1)
                 rev2 = Int((Rnd() * 10) + 1)
                 For mp = 0 To ep - 1
                     If (num(mp) = (rev1 * rev2)) Then
-                        itc = 1 : Exit For
+                        Repeated = True : Exit For
                     End If
                 Next
             Loop
@@ -196,7 +196,6 @@ Public Class Form1
     ''' </summary>
     Private Sub vis(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim f As Win
-        Dim ua As Byte
         If DirectCast(sender, Button).Text = CStr(m1(Quiz) * m2(Quiz)) Then
             DirectCast(sender, Button).Visible = False
             Quiz += 1
@@ -238,11 +237,11 @@ Public Class Form1
                             End If
                     End Select
                     PowerButton1.Visible = True
-                    Label11.Visible = 1
-                    Label1.Visible = 0
-                    Label2.Visible = 0
-                    Label3.Visible = 0
-                    Label10.Visible = 0
+                    Label11.Visible = True
+                    Label1.Visible = False
+                    Label2.Visible = False
+                    Label3.Visible = False
+                    Label10.Visible = False
                 Else
                     f = New Win
                     f.Show()

@@ -122,16 +122,16 @@ Partial Public Class Form3
         num(0) = T1 * T2
 
         For I = 1 To 14
-            Dim ChangeCall As Boolean = True
+            Dim Repeated As Boolean = True
             ' Redraws until the product differs from every earlier one, so each question matches
             ' exactly one tile. For example, if num(0) is 12 from 3×4, then 2×6 is rejected.
-            Do While ChangeCall = True
-                ChangeCall = False
+            Do While Repeated = True
+                Repeated = False
                 T1 = Int(Rnd() * 10) + 1
                 T2 = Int(Rnd() * 10) + 1
                 For j As Byte = 0 To I - 1
                     If num(j) = T1 * T2 Then
-                        ChangeCall = True
+                        Repeated = True
                         Exit For
                     End If
                 Next
