@@ -186,14 +186,12 @@ Module Module1
             Dim FStream As FileStream
             Dim TmpStream As FileStream
             Dim BReader As BinaryReader
-            Dim BWriter As BinaryWriter
             Dim TmpWriter As BinaryWriter
             Dim NameChar As Char
 
             FStream = New FileStream("Data1.bin", FileMode.OpenOrCreate)
             TmpStream = New FileStream("Temp1.bin", FileMode.OpenOrCreate)
             BReader = New BinaryReader(FStream)
-            BWriter = New BinaryWriter(FStream)
             TmpWriter = New BinaryWriter(TmpStream)
             Dim I As Byte
 
@@ -367,12 +365,11 @@ Module Module1
             FWriter.Write(CByte(1))
 
             Dim I As Byte
-            Dim NameStr As String = Name
 
             For I = 0 To 29
 
-                If I < NameStr.Length Then
-                    Dim CurrentByte As Byte = CByte(Asc(NameStr.Substring(I, 1)))
+                If I < Name.Length Then
+                    Dim CurrentByte As Byte = CByte(Asc(Name.Substring(I, 1)))
                     FWriter.Write(CurrentByte)
                 Else
                     FWriter.Write(CByte(0))
@@ -572,14 +569,12 @@ Module Module1
             Dim FStream As FileStream
             Dim TmpStream As FileStream
             Dim BReader As BinaryReader
-            Dim BWriter As BinaryWriter
             Dim TmpWriter As BinaryWriter
             Dim NameChar As Char
 
             FStream = New FileStream("Data2.bin", FileMode.OpenOrCreate)
             TmpStream = New FileStream("Temp2.bin", FileMode.OpenOrCreate)
             BReader = New BinaryReader(FStream)
-            BWriter = New BinaryWriter(FStream)
             TmpWriter = New BinaryWriter(TmpStream)
             ' The count is read before staging, so the reader is already positioned at record 1
             ' for the scan.
@@ -647,12 +642,10 @@ Module Module1
                     If GetAllSecond(Min, Sec) < AllSec Then Exit For
                 Next
                 BReader.Close()
-                BWriter.Close()
 
                 If SegNum <= 10 Then InsertSeg2(SegNum)
             Else
                 BReader.Close()
-                BWriter.Close()
                 ' An existing player is moved only to a slot at or before their old one, so a
                 ' repeat result that beats nothing leaves the list as it was.
                 If NameNum >= BestExist And BestExist <> 0 Then
@@ -677,12 +670,11 @@ Module Module1
             FWriter.Write(CByte(1))
 
             Dim I As Byte
-            Dim NameStr As String = Name
 
             For I = 0 To 29
 
-                If I < NameStr.Length Then
-                    Dim CurrentByte As Byte = CByte(Asc(NameStr.Substring(I, 1)))
+                If I < Name.Length Then
+                    Dim CurrentByte As Byte = CByte(Asc(Name.Substring(I, 1)))
                     FWriter.Write(CurrentByte)
                 Else
                     FWriter.Write(CByte(0))
