@@ -25,26 +25,26 @@ Public Class TextNumber
         End Set
     End Property
     Private Sub TextNumber_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
-        Dim K As Integer, F As Integer
-        Dim J As Boolean
-        F = Me.Text.Length
+        Dim K As Integer, TextLength As Integer
+        Dim PointFound As Boolean
+        TextLength = Me.Text.Length
         If e.KeyChar = "-" And Salb = False Then
             e.Handled = True
-        ElseIf e.KeyChar = "-" And F > 0 Then
+        ElseIf e.KeyChar = "-" And TextLength > 0 Then
             e.Handled = True
         ElseIf e.KeyChar = "." And Fasl = False Then
             e.Handled = True
-        ElseIf F = 0 And e.KeyChar = "." Then
+        ElseIf TextLength = 0 And e.KeyChar = "." Then
             e.Handled = True
-        ElseIf F = 1 And e.KeyChar = "0" And Me.Text = "0" Then
+        ElseIf TextLength = 1 And e.KeyChar = "0" And Me.Text = "0" Then
             e.Handled = True
         Else
-            ' Scans the existing text with 1-based Mid, and J becomes True if a point is already
-            ' there.
-            For K = 1 To F
-                If Mid(Me.Text, K, 1) = "." Then J = True
+            ' Scans the existing text with 1-based Mid, and PointFound becomes True if a point is
+            ' already there.
+            For K = 1 To TextLength
+                If Mid(Me.Text, K, 1) = "." Then PointFound = True
             Next
-            If J = True And e.KeyChar = "." Then
+            If PointFound = True And e.KeyChar = "." Then
                 e.Handled = True
             ElseIf (Asc(e.KeyChar) >= 48 And Asc(e.KeyChar) <= 57) Or _
                 Asc(e.KeyChar) = 8 Or Asc(e.KeyChar) = 46 Or Asc(e.KeyChar) = 45 Then
